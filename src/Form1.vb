@@ -26,7 +26,6 @@ Public Class Form1
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        DataGridView1.EndEdit()
         Me.BindingContext(dt).EndCurrentEdit()
         da.Update(dt)
         '重新读取,显示数据库中现有的数据
@@ -36,8 +35,6 @@ Public Class Form1
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        DataGridView1.CancelEdit()
-        Me.BindingContext(dt).CancelCurrentEdit()
         dt.RejectChanges()
         DataGridView1.ReadOnly = True
     End Sub

@@ -5,17 +5,22 @@ Public Class Form1Tests
     End Function
 
     <Fact>
-    Sub ANewRowSavedIsThereWhenTheTableIsReadAgain()
+    Sub NewAndChangedRowsSavedAreThereWhenTheTableIsReadAgain()
         SignIn("admin", "admin")
         Dim f = Forms.Form1
         f.cmdNew.PerformClick()
         Assert.False(f.DataGridView1.ReadOnly)
         f.DataGridView1.Rows(2).Cells("name").Value = "KCl"
         f.DataGridView1.Rows(2).Cells("amount").Value = 7
+        ' Typed as a user types: the cell's edit ends, the row's stays open until 保存.
+        f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells("name")
+        f.DataGridView1.BeginEdit(True)
+        f.DataGridView1.EditingControl.Text = "Water"
+        f.DataGridView1.EndEdit()
         f.cmdSave.PerformClick()
         Assert.True(f.DataGridView1.ReadOnly)
         Assert.Equal(3L, f.DataGridView1.Rows(2).Cells("ID").Value)
-        Assert.Equal({"Ethanol|500", "NaCl|20", "KCl|7"}, Db("Select * From drug Order By ID").Rows.Cast(Of DataRow).Select(Function(r) r!name & "|" & r!amount))
+        Assert.Equal({"Water|500", "NaCl|20", "KCl|7"}, Db("Select * From drug Order By ID").Rows.Cast(Of DataRow).Select(Function(r) r!name & "|" & r!amount))
     End Sub
 
     <Fact>
@@ -23,6 +28,7 @@ Public Class Form1Tests
         SignIn("admin", "admin")
         Dim f = Forms.Form1
         f.cmdEdit.PerformClick()
+        Assert.False(f.DataGridView1.ReadOnly)
         f.DataGridView1.Rows(0).Cells("name").Value = "Water"
         f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells(1)
         f.Button2.PerformClick()

@@ -4,10 +4,6 @@ Imports Mono.Data.Sqlite
 
 Module Helpers
 
-    Function Forms() As 实验室药品管理系统.My.MyProject.MyForms
-        Return 实验室药品管理系统.My.MyProject.Forms
-    End Function
-
     ' Runs SQL on the program's db.mdb and returns the rows it reads.
     Function Db(ByVal sql As String) As DataTable
         Dim t As New DataTable
