@@ -11,14 +11,9 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbConnection
         Friend Inner As SqliteConnection
         Dim path As String
-        Dim connectionStr As String
 
-        Public Property ConnectionString() As String
-            Get
-                Return connectionStr
-            End Get
+        Public WriteOnly Property ConnectionString() As String
             Set(ByVal value As String)
-                connectionStr = value
                 Dim b As New DbConnectionStringBuilder
                 b.ConnectionString = value
                 path = CStr(b("Data Source")).Replace("\"c, IO.Path.DirectorySeparatorChar)

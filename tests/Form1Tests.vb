@@ -1,9 +1,5 @@
 Public Class Form1Tests
 
-    Function Names(ByVal f As Form1) As String()
-        Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToArray()
-    End Function
-
     <Fact>
     Sub NewAndChangedRowsSavedAreThereWhenTheTableIsReadAgain()
         SignIn("admin", "admin")

@@ -24,6 +24,11 @@ Module Helpers
         Return Forms.login
     End Function
 
+    ' The drug names that Form1's grid shows.
+    Function Names(ByVal f As Form1) As String()
+        Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToArray()
+    End Function
+
     Function SignIn(ByVal name As String, ByVal password As String) As login
         Dim l = Start()
         l.TextBox1.Text = name

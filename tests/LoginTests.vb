@@ -23,7 +23,7 @@ Public Class LoginTests
         Assert.True(l.IsDisposed)
         Assert.True(f.Visible And f.Button1.Visible And f.DataGridView1.ReadOnly)
         Assert.False(f.cmdNew.Visible Or f.cmdEdit.Visible Or f.cmdSave.Visible Or f.cmdCancel.Visible Or f.Button2.Visible Or f.Button4.Visible)
-        Assert.Equal({"Ethanol", "NaCl"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("name").Value))
+        Assert.Equal({"Ethanol", "NaCl"}, Names(f))
     End Sub
 
     <Fact>
