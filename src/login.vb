@@ -2,7 +2,6 @@ Imports System.Data.OleDb
 Public Class login
 
     Dim cnn As OleDbConnection
-    Dim connectionStr As String
 
 
     ''' <summary>
@@ -30,14 +29,8 @@ Public Class login
     Private Sub login_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FormFade("in")
-        Dim dbfilename
-        ' The trailing semicolon ends Data Source, because the password clause is appended
-        ' straight after it.
-        dbfilename = Application.StartupPath & "\db.mdb;"
-
-        connectionStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dbfilename & "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         cnn = New OleDbConnection
-        cnn.ConnectionString = connectionStr
+        cnn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\db.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         ' The connection stays open until an administrator signs in or the form closes.
         cnn.Open()
     End Sub
@@ -62,13 +55,11 @@ Public Class login
         ElseIf TextBox1.Text = "" And TextBox2.Text <> "" Then
             MsgBox("请输入帐号!", MsgBoxStyle.OkOnly, "提示")
         Else
-            Dim sqlstr As String
             ' OleDb binds the ? placeholders by position, not by name, so the two AddWithValue
             ' calls must stay in name-then-password order.
-            sqlstr = "Select * From adminuser Where name = ? AND password = ?"
             Dim cmd As OleDbCommand = New OleDbCommand
             cmd.Connection = cnn
-            cmd.CommandText = sqlstr
+            cmd.CommandText = "Select * From adminuser Where name = ? AND password = ?"
             cmd.Parameters.AddWithValue("@name", TextBox1.Text)
             cmd.Parameters.AddWithValue("@password", TextBox2.Text)
             If cmd.ExecuteScalar > 0 Then
